@@ -175,7 +175,7 @@ Public Class Form1
                 Call CheckGamePath()
                 LabelGamePathData.Text = GamePath
                 Try
-                    ' The found path is saved with its trailing backslash, so later starts read it
+                    ' The found path is saved with its trailing separator, so later starts read it
                     ' from AppRegFO2Path and skip the uninstall lookup.
                     My.Computer.Registry.SetValue(AppRegPath, AppRegFO2Path, GamePath)
                 Catch
@@ -354,7 +354,8 @@ Public Class Form1
         Try
             For Each foundBfsFile As String In My.Computer.FileSystem.GetFiles(GamePath, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.bfs")
                 ' GetFiles returns full paths starting with GamePath, and CheckGamePath made
-                ' GamePath end with a backslash, so cutting its length leaves the bare file name.
+                ' GamePath end with the directory separator, so cutting its length leaves the
+                ' bare file name.
                 ' Example: GamePath "D:\Games\Race\" is 14 characters, so "D:\Games\Race\mod.bfs"
                 ' becomes "mod.bfs".
                 Dim BfsFile As String = foundBfsFile.Substring(BfsDirectoryLength)
@@ -462,12 +463,13 @@ Public Class Form1
 
 #Region "Sub CheckGamePath"
     ''' <summary>
-    ''' Every path here is built as GamePath &amp; name, so GamePath must end with a backslash.
+    ''' Every path here is built as GamePath &amp; name, so GamePath must end with the directory
+    ''' separator ("\" on Windows).
     ''' GamePath must be set before the call, because EndsWith on Nothing throws.
     ''' </summary>
     Private Sub CheckGamePath()
-        If Not GamePath.EndsWith("\") Then
-            GamePath = GamePath & "\"
+        If Not GamePath.EndsWith(IO.Path.DirectorySeparatorChar) Then
+            GamePath = GamePath & IO.Path.DirectorySeparatorChar
         End If
     End Sub
 #End Region
