@@ -169,7 +169,7 @@ Public Class Form1
         'Set Game Path
         If My.Computer.Registry.GetValue(AppRegPath, AppRegFO2Path, Nothing) Is Nothing Then
             If My.Computer.Registry.GetValue(GameRegPath, GameRegKey, Nothing) Is Nothing Then
-                StatusStrip.Text = "FlatOut 2 Registry Key not found. Select FlatOut Directory under Settings > FlatOut Directory"
+                ToolStripStatusLabel1.Text = "FlatOut 2 Registry Key not found. Select FlatOut Directory under Settings > FlatOut Directory"
             Else
                 GamePath = My.Computer.Registry.GetValue(GameRegPath, GameRegKey, Nothing).ToString
                 Call CheckGamePath()

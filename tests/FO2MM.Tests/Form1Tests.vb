@@ -55,6 +55,7 @@ Public Class Form1Tests
             Dim form As Form1 = game.Start()
             Assert.Contains("FlatOut 2 Directory is not correct", game.Messages.Single())
             Assert.False(form.ButtonOk.Enabled Or form.ButtonGame.Enabled Or form.ButtonRefresh.Enabled)
+            Assert.StartsWith("FlatOut 2 Registry Key not found", form.ToolStripStatusLabel1.Text)
         End Using
     End Sub
 
