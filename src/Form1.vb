@@ -191,9 +191,14 @@ Public Class Form1
         End If
 
         ' When neither registry value exists, GamePath is still Nothing and & treats it as an
-        ' empty string, so this looks for flatout2.exe relative to the current directory.
+        ' empty string, so this looks for flatout2.exe relative to the current directory. Found
+        ' there, the current directory becomes GamePath, which GetPatchContent lists.
         If My.Computer.FileSystem.FileExists(GamePath & "flatout2.exe") Then
             GamePathExist = True
+            If GamePath Is Nothing Then
+                GamePath = My.Computer.FileSystem.CurrentDirectory
+                Call CheckGamePath()
+            End If
 
             If My.Computer.FileSystem.FileExists(GamePath & "patch1.bfs") Then
                 If My.Computer.FileSystem.FileExists(GamePath & "Readme_v1.3_patch.htm") Then

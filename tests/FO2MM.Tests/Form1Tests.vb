@@ -49,6 +49,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub StartInsideGameFolderWithoutStoredPathListsItsArchives()
+        Using game As New TestGame("flatout2.exe", "fo2a.bfs", "mod.bfs")
+            game.ClearStoredPath()
+            Environment.CurrentDirectory = game.Folder
+            Assert.Equal({"mod.bfs"}, Items(game.Start().CheckedListBox1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartWithoutGameFolderShowsErrorAndDisablesButtons()
         Using game As New TestGame()
             game.ClearStoredPath()
