@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 
 Public Class Form1
 
@@ -8,7 +8,7 @@ Public Class Form1
     ''' Same as the designer MinimumSize height. It is stored as the window height when the registry
     ''' has none, and Form1_Resize keeps it current.
     ''' </summary>
-    Public Shared AppHeight As Integer = "552"
+    Public Shared AppHeight As Integer = 552
 
     Private GamePath As String
     Private GamePathExist As Boolean = False
@@ -33,10 +33,10 @@ Public Class Form1
 
 #Region "Form1 Load"
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim AppTitle As Object
+        Dim AppTitle As String
         'set Form Title
         AppTitle = My.Application.Info.Title & " " & String.Format("v{0}", My.Application.Info.Version.ToString)
-        Me.Text = String.Format("{0}", AppTitle)
+        Me.Text = AppTitle
         'Set StatusLabel
         ToolStripStatusLabel1.Text = My.Application.Info.Copyright
 
@@ -457,7 +457,7 @@ Public Class Form1
     Private Sub GetLastWriteTime()
         If My.Computer.FileSystem.FileExists(GamePath & "filesystem") Then
             Try
-                Dim DataFilesystem As Object = My.Computer.FileSystem.GetFileInfo(GamePath & "filesystem")
+                Dim DataFilesystem As FileInfo = My.Computer.FileSystem.GetFileInfo(GamePath & "filesystem")
                 LabelLastChangedData.Text = DataFilesystem.LastWriteTime
             Catch
                 LabelLastChangedData.Text = "ERROR: Could not get File Information"
@@ -652,7 +652,7 @@ Public Class Form1
     End Sub
 
     Private Sub CheckForUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdateToolStripMenuItem.Click
-        Dim UpdateUrl As Object = "http://updates.example/projects/flatout2_bfs_manager/version.php?version=" & String.Format(My.Application.Info.Version.ToString)
+        Dim UpdateUrl As String = "http://updates.example/projects/flatout2_bfs_manager/version.php?version=" & My.Application.Info.Version.ToString
         Process.Start(UpdateUrl)
     End Sub
 
